@@ -96,9 +96,9 @@ Public Class frmMain
         Dim strFile As String
         Dim fileEntries As String() = IO.Directory.GetFiles(targetDirectory)
         For Each strFile In fileEntries
-            Dim tmp As Integer = strFile.LastIndexOf("\")
+            Dim tmp As Integer = strFile.LastIndexOf(IO.Path.DirectorySeparatorChar)
             Dim upperSize As Integer = strFile.Length
-            Dim strNewFile As String = strNewCurrent & "\" & strFile.Substring(tmp + 1, upperSize - tmp - 1)
+            Dim strNewFile As String = strNewCurrent & IO.Path.DirectorySeparatorChar & strFile.Substring(tmp + 1, upperSize - tmp - 1)
             lblProcess.Text = Me.ConvertFile(strFile, strNewFile)
         Next
         Dim strDir As String
@@ -150,10 +150,10 @@ Public Class frmMain
             IO.File.Move(strFileCore, strNewFile)
             Exit Sub
         Else
-            arrSlash = txtFile.Text.LastIndexOf("\")
+            arrSlash = txtFile.Text.LastIndexOf(IO.Path.DirectorySeparatorChar)
             NewStringUpperSize = txtFile.Text.Length
             strNewCurrent = txtFile.Text.Substring(0, arrSlash) + "_bin"
-            strNewFile = strNewCurrent & "\" & txtFile.Text.Substring(arrSlash + 1, NewStringUpperSize - arrSlash - 1)
+            strNewFile = strNewCurrent & IO.Path.DirectorySeparatorChar & txtFile.Text.Substring(arrSlash + 1, NewStringUpperSize - arrSlash - 1)
             lblProcess.Text = "Processing : " + Me.ConvertFile(txtFile.Text, strNewFile)
             Exit Sub
         End If
