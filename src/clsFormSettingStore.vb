@@ -33,7 +33,7 @@ Public Class clsFormSettingStore
         _FormName = formName
         ' Opened once and reused by both methods; registryPath must end with a backslash since
         ' FormName is appended directly.
-        Key = Registry.LocalMachine.CreateSubKey(registryPath & Me.FormName)
+        Key = Registry.CurrentUser.CreateSubKey(registryPath & Me.FormName)
 
     End Sub
 

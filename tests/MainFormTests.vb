@@ -9,6 +9,8 @@ Public Class MainFormTests
 
     <Fact>
     Sub ClosingStoresPositionAndExcludesForTheNextStart()
+        Dim key As String = New clsCommon().strRegPath
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(key, False)
         Dim f As frmMain = ShownMain()
         clsCommon.arrExcludes.Clear()
         clsCommon.arrExcludes.Add("*.bak")
@@ -19,6 +21,7 @@ Public Class MainFormTests
         f = ShownMain()
         Assert.Equal(New Drawing.Point(123, 45), f.Location)
         Assert.Contains("*.bak", clsCommon.arrExcludes.Cast(Of String)())
+        Assert.Equal(123, Microsoft.Win32.Registry.CurrentUser.OpenSubKey(key).GetValue("Left"))
         f.Close()
     End Sub
 End Class
