@@ -55,8 +55,7 @@ Public Class frmMain
 
 
             ' WHAT kind of file ?
-            Dim tmp As Integer = strInFile.LastIndexOf(".")
-            Dim strExt As String = strInFile.Substring(tmp, strInFile.Length - tmp)
+            Dim strExt As String = IO.Path.GetExtension(strInFile)
             For Each strExcExt As String In clsCommon.arrExcludes
                 If strExcExt.ToLower = ("*" & strExt).ToLower Then
                     IO.File.Copy(strInFile, strOutFile)
@@ -136,18 +135,18 @@ Public Class frmMain
             Exit Sub
         End If
 
-        Dim arrBin As Integer
         Dim arrSlash As Integer
         Dim NewStringUpperSize As Integer
         Dim strNewFile As String
 
         If chkOverwrite.Checked = True Then
-            arrBin = txtFile.Text.LastIndexOf(".")
-            Dim strFileCore As String = txtFile.Text.Substring(0, arrBin) + ".tmp"
+            Dim strFileCore As String = IO.Path.ChangeExtension(txtFile.Text, ".tmp")
             strNewFile = txtFile.Text
             lblProcess.Text = "Processing : " + Me.ConvertFile(txtFile.Text, strFileCore)
-            IO.File.Delete(txtFile.Text)
-            IO.File.Move(strFileCore, strNewFile)
+            If er = 0 Then
+                IO.File.Delete(txtFile.Text)
+                IO.File.Move(strFileCore, strNewFile)
+            End If
             Exit Sub
         Else
             arrSlash = txtFile.Text.LastIndexOf(IO.Path.DirectorySeparatorChar)

@@ -1,7 +1,7 @@
 Public Class ConvertTests
     Implements IDisposable
 
-    Private ReadOnly root As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    Private ReadOnly root As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
     Private ReadOnly main As frmMain = ShownMain()
 
     Public Sub New()
@@ -47,17 +47,28 @@ Public Class ConvertTests
         Assert.Equal("one" & vbCr & "two" & vbCr, Read("dir/name.txt"))
         Assert.Equal(New String() {Path.Combine(root, "dir")}, Directory.GetDirectories(root))
         Assert.Equal(New String() {Path.Combine(root, "dir", "name.txt")}, Directory.GetFiles(Path.Combine(root, "dir")))
+
+        main.txtFile.Text = Write("dir/NOTES", "n" & vbCrLf)
+        main.btnA2B.PerformClick()
+        Assert.Equal("n" & vbCr, Read("dir/NOTES"))
+
+        Write("dir/name.tmp", "stale")
+        main.txtFile.Text = Path.Combine(root, "dir", "name.txt")
+        main.btnB2A.PerformClick()
+        Assert.Equal("one" & vbCr & "two" & vbCr, Read("dir/name.txt"))
     End Sub
 
     <Fact>
     Sub FolderIsConvertedIntoTheSameTreeUnderBinFolder()
         Write("dir/a.txt", "a" & vbCrLf)
         Write("dir/sub/b.txt", "b" & vbCrLf)
+        Write("dir/sub/README", "r" & vbCrLf)
         main.txtFolder.Text = Path.Combine(root, "dir")
         main.btnA2B.PerformClick()
         Assert.Equal("a" & vbCr, Read("dir_bin/a.txt"))
         Assert.Equal("b" & vbCr, Read("dir_bin/sub/b.txt"))
-        Assert.Equal("2 file(s) converted successfully, 0 file(s) skipped, 0 file convert error(s)", Status)
+        Assert.Equal("r" & vbCr, Read("dir_bin/sub/README"))
+        Assert.Equal("3 file(s) converted successfully, 0 file(s) skipped, 0 file convert error(s)", Status)
     End Sub
 
     <Fact>
