@@ -66,19 +66,15 @@ Public Class frmMain
                 End If
             Next
 
-            Dim objRead As New IO.StreamReader(strInFile)
-            Dim fs As New IO.FileStream(strOutFile, IO.FileMode.CreateNew, IO.FileAccess.Write)
-            Dim objWrite As New IO.StreamWriter(fs)
-            Do
-                If blnASCII = True Then
-                    objWrite.Write(objRead.ReadLine() + ControlChars.NewLine)
-                Else
-                    objWrite.Write(objRead.ReadLine() + ControlChars.Cr)
-                End If
-            Loop While objRead.Peek <> -1
-            objWrite.Close()
-            fs.Close()
-            objRead.Close()
+            Using objRead As New IO.StreamReader(strInFile), fs As New IO.FileStream(strOutFile, IO.FileMode.CreateNew, IO.FileAccess.Write), objWrite As New IO.StreamWriter(fs)
+                Do While objRead.Peek <> -1
+                    If blnASCII = True Then
+                        objWrite.Write(objRead.ReadLine() + ControlChars.NewLine)
+                    Else
+                        objWrite.Write(objRead.ReadLine() + ControlChars.Cr)
+                    End If
+                Loop
+            End Using
             ok = ok + 1
             Me.convertLog(strInFile, "conv")
         Catch ex As Exception
@@ -162,7 +158,7 @@ AllFiles:
         If txtFolder.Text = "" Then Exit Sub
         chkOverwrite.Checked = False
         strNewRoot = txtFolder.Text + "_bin"
-        intOrgLength = txtFolder.Text.Length
+        intOrgLength = txtFolder.Text.TrimEnd(IO.Path.DirectorySeparatorChar).Length
         strNewCurrent = strNewRoot
         Me.ProcessDirectory(txtFolder.Text)
 
@@ -187,6 +183,7 @@ AllFiles:
         With New OpenFileDialog
             .ShowDialog()
             txtFile.Text = .FileName
+            .Dispose()
         End With
         txtFolder.Text = ""
 
@@ -198,6 +195,7 @@ AllFiles:
             .ShowNewFolderButton = False
             .ShowDialog()
             txtFolder.Text = .SelectedPath
+            .Dispose()
         End With
         txtFile.Text = ""
 
@@ -224,6 +222,7 @@ AllFiles:
 
         With New frmIncExc
             .ShowDialog()
+            .Dispose()
         End With
 
     End Sub
@@ -236,6 +235,7 @@ AllFiles:
             .txtLog.Text = .txtLog.Text + Me.er.ToString() + " convert errors" + ControlChars.NewLine + err + ControlChars.NewLine + ControlChars.NewLine
             .txtLog.Text = .txtLog.Text + Now().ToLongDateString + " @ " + Now().ToLongTimeString
             .ShowDialog()
+            .Dispose()
         End With
 
     End Sub
