@@ -91,9 +91,9 @@ Public Class frmMain
         Dim strFile As String
         Dim fileEntries As String() = IO.Directory.GetFiles(targetDirectory)
         For Each strFile In fileEntries
-            Dim tmp As Integer = strFile.LastIndexOf(IO.Path.DirectorySeparatorChar)
+            Dim intSlash As Integer = strFile.LastIndexOf(IO.Path.DirectorySeparatorChar)
             Dim upperSize As Integer = strFile.Length
-            Dim strNewFile As String = strNewCurrent & IO.Path.DirectorySeparatorChar & strFile.Substring(tmp + 1, upperSize - tmp - 1)
+            Dim strNewFile As String = strNewCurrent & IO.Path.DirectorySeparatorChar & strFile.Substring(intSlash + 1, upperSize - intSlash - 1)
             lblProcess.Text = Me.ConvertFile(strFile, strNewFile)
         Next
         Dim strDir As String
@@ -131,24 +131,24 @@ Public Class frmMain
             Exit Sub
         End If
 
-        Dim arrSlash As Integer
+        Dim intSlash As Integer
         Dim NewStringUpperSize As Integer
         Dim strNewFile As String
 
         If chkOverwrite.Checked = True Then
-            Dim strFileCore As String = IO.Path.ChangeExtension(txtFile.Text, ".tmp")
+            Dim strTmpFile As String = IO.Path.ChangeExtension(txtFile.Text, ".tmp")
             strNewFile = txtFile.Text
-            lblProcess.Text = "Processing : " + Me.ConvertFile(txtFile.Text, strFileCore)
+            lblProcess.Text = "Processing : " + Me.ConvertFile(txtFile.Text, strTmpFile)
             If er = 0 Then
                 IO.File.Delete(txtFile.Text)
-                IO.File.Move(strFileCore, strNewFile)
+                IO.File.Move(strTmpFile, strNewFile)
             End If
             Exit Sub
         Else
-            arrSlash = txtFile.Text.LastIndexOf(IO.Path.DirectorySeparatorChar)
+            intSlash = txtFile.Text.LastIndexOf(IO.Path.DirectorySeparatorChar)
             NewStringUpperSize = txtFile.Text.Length
-            strNewCurrent = txtFile.Text.Substring(0, arrSlash) + "_bin"
-            strNewFile = strNewCurrent & IO.Path.DirectorySeparatorChar & txtFile.Text.Substring(arrSlash + 1, NewStringUpperSize - arrSlash - 1)
+            strNewCurrent = txtFile.Text.Substring(0, intSlash) + "_bin"
+            strNewFile = strNewCurrent & IO.Path.DirectorySeparatorChar & txtFile.Text.Substring(intSlash + 1, NewStringUpperSize - intSlash - 1)
             lblProcess.Text = "Processing : " + Me.ConvertFile(txtFile.Text, strNewFile)
             Exit Sub
         End If
