@@ -11,14 +11,14 @@ Public Class AssemblyInfo
         ' Purpose : Return the assembly module name
         Get
             ' GetName.Name = myProject = MyAssembly
-            Return myType.Assembly.GetName.Name.ToString
+            Return myType.Assembly.GetName.Name
         End Get
     End Property
     Public ReadOnly Property AsmFQName() As String
         ' Purpose : Returns fully qualified name of this assembly
         Get
             ' = myProject.MyAssembly
-            Return myType.Assembly.GetName.FullName.ToString
+            Return myType.Assembly.GetName.FullName
         End Get
     End Property
     Public ReadOnly Property CodeBase() As String

@@ -78,7 +78,6 @@ Public Class frmMain
             ok = ok + 1
             Me.convertLog(strInFile, "conv")
         Catch ex As Exception
-            Dim s As String = "ConvertFile Error:" & ControlChars.NewLine & ControlChars.NewLine & ex.ToString
             er = er + 1
             Me.convertLog(strInFile, "err")
         End Try
